@@ -559,11 +559,11 @@ Partial Public Class Ralrevio_Main
         '
         'DataGridView_User
         '
-        Me.DataGridView_User.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DataGridView_User.BackgroundColor = System.Drawing.Color.White
         Me.DataGridView_User.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.DataGridView_User.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView_User.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.IP, Me.Username, Me.Status, Me.Chat})
+        Me.DataGridView_User.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.DataGridView_User.Location = New System.Drawing.Point(1, 0)
         Me.DataGridView_User.Name = "DataGridView_User"
         Me.DataGridView_User.Size = New System.Drawing.Size(198, 179)
