@@ -424,17 +424,18 @@ Partial Public Class Ralrevio_Main
         bw_login.CancelAsync()
     End Sub
 
-    Private Sub ListBox_Contacts2_ItemActivate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox_Contacts2.ItemActivate
-        OpenChat(ListBox_Contacts2.SelectedItems(0).Text)
-    End Sub
-
+    ' A left click opens the contact's chat, a right click selects it and shows the context menu.
     Private Sub ListBox_Contacts2_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox_Contacts2.MouseUp
         Dim Item As ListViewItem = ListBox_Contacts2.GetItemAt(e.X, e.Y)
-        If e.Button <> MouseButtons.Right Or Item Is Nothing Then Exit Sub
-        Item.Selected = True
-        Selected_Contact = GetIndexByName(Item.Text)
-        ToolStrip_Block.Checked = DataGridView_User.Rows(Selected_Contact).Tag IsNot Nothing
-        ContextMenu_Contacts.Show(ListBox_Contacts2, e.Location)
+        If Item Is Nothing Then Exit Sub
+        If e.Button = MouseButtons.Left Then
+            OpenChat(Item.Text)
+        ElseIf e.Button = MouseButtons.Right Then
+            Item.Selected = True
+            Selected_Contact = GetIndexByName(Item.Text)
+            ToolStrip_Block.Checked = DataGridView_User.Rows(Selected_Contact).Tag IsNot Nothing
+            ContextMenu_Contacts.Show(ListBox_Contacts2, e.Location)
+        End If
     End Sub
 
     Private Sub ToolStrip_Chat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStrip_Chat.Click
