@@ -364,7 +364,7 @@ Partial Public Class Ralrevio_Main
             Exit Sub
         End If
         ' Messages and files of unknown or blocked contacts are dropped, and all of them in panic mode.
-        If Row = -1 OrElse Blocked OrElse DataGridView_User.Rows(Row).Tag IsNot Nothing Then Exit Sub
+        If Row = -1 OrElse Blocked OrElse CBool(DataGridView_User.Rows(Row).Tag) Then Exit Sub
         Dim Chat As Ralrevio_Chat = OpenChat(Field(1))
         If Field(0) = "MSG" Then
             Chat.AddLine(Field(1) & ": " & Field(2))
@@ -433,7 +433,7 @@ Partial Public Class Ralrevio_Main
         ElseIf e.Button = MouseButtons.Right Then
             Item.Selected = True
             Selected_Contact = GetIndexByName(Item.Text)
-            ToolStrip_Block.Checked = DataGridView_User.Rows(Selected_Contact).Tag IsNot Nothing
+            ToolStrip_Block.Checked = CBool(DataGridView_User.Rows(Selected_Contact).Tag)
             ContextMenu_Contacts.Show(ListBox_Contacts2, e.Location)
         End If
     End Sub
@@ -442,10 +442,10 @@ Partial Public Class Ralrevio_Main
         OpenChat(CStr(DataGridView_User.Rows(Selected_Contact).Cells(1).Value))
     End Sub
 
-    ' A blocked contact's row carries a Tag.
+    ' A blocked contact's row has True in its Tag.
     Private Sub ToolStrip_Block_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStrip_Block.Click
         With DataGridView_User.Rows(Selected_Contact)
-            .Tag = If(.Tag Is Nothing, True, Nothing)
+            .Tag = Not CBool(.Tag)
         End With
     End Sub
 

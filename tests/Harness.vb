@@ -47,7 +47,7 @@ Public Class Peer
     ' Sends one message to the program from this peer's address and returns the answer, pumping
     ' the program's message loop meanwhile.
     Public Function Send(ByVal Line As String) As String
-        Dim Work = Tasks.Task.Run(Function()
+        Dim Work = Task.Run(Function()
                                       Using c As New TcpClient(New IPEndPoint(Address, 0))
                                           c.Connect(Harness.Own, Port)
                                           Write(c, Line)
