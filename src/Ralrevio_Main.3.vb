@@ -164,6 +164,8 @@ Partial Public Class Ralrevio_Main
     End Sub
 
     Private Sub Ralrevio_Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when ShowInTaskbar recreates the handle: only the first one counts.
+        If bw_login IsNot Nothing Then Exit Sub
         bw_login = New System.ComponentModel.BackgroundWorker
         Client = New TcpClient
         Client_Max = 65536
