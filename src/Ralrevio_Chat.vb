@@ -24,6 +24,7 @@ Public Class Ralrevio_Chat
             AddLine(.tb_Login_Username.Text & ": " & tb_Chat_Message.Text)
         End With
         tb_Chat_Message.Clear()
+        tb_Chat_Message.Focus()
     End Sub
 
     Private Sub btn_Chat_File_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Chat_File.Click

@@ -176,12 +176,17 @@ Partial Public Class Ralrevio_Main
         StartPosition = FormStartPosition.Manual
         PrepareForm()
         LoadMySettings()
-        ApplyMySettings()
         PublicIP = GetPublicIP()
         Label_Settings_IP.Text = PublicIP
         ShowNewVersion()
         If My.Settings.StartIcon Then Minimize()
         If My.Settings.Autostart Then Login()
+    End Sub
+
+    ' Applied once the window shows: under Mono, a handle that ShowInTaskbar recreates inside Load
+    ' no longer draws its panels.
+    Private Sub Ralrevio_Main_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+        ApplyMySettings()
     End Sub
 
     Public Sub ApplyMySettings()

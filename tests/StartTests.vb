@@ -14,6 +14,7 @@ Public Class StartTests
         Assert.True(Main.Panel_Login.Visible)
         Assert.False(Main.Panel_Wait.Visible)
         Assert.Equal(Environment.UserName, Main.tb_Login_Username.Text)
+        WaitFor(Function() Main.Opacity < 1)
         Assert.Equal(0.9, Main.Opacity, 2)
         Assert.True(Main.NotifyIcon1.Visible)
         Assert.Equal(Main.PublicIP, Main.Label_Settings_IP.Text)
