@@ -361,7 +361,6 @@ Partial Public Class Ralrevio_Main
 
     Private Sub HandleMessage(ByVal Address As String, ByVal Line As String)
         Dim Field As String() = Line.Split(New Char() {"|"c}, 3)
-        Dim Row As Integer = GetIndexByName(Field(1))
         If Field(0) = "HELLO" Or Field(0) = "STATUS" Then
             Dim State As Integer = CInt(Field(2))
             Dim Old As Integer = SetContact(Address, Field(1), State)
@@ -371,6 +370,7 @@ Partial Public Class Ralrevio_Main
             Exit Sub
         End If
         ' Messages and files of unknown or blocked contacts are dropped, and all of them in panic mode.
+        Dim Row As Integer = GetIndexByName(Field(1))
         If Row = -1 OrElse Blocked OrElse CBool(DataGridView_User.Rows(Row).Tag) Then Exit Sub
         Dim Chat As Ralrevio_Chat = OpenChat(Field(1))
         If Field(0) = "MSG" Then
