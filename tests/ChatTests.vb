@@ -3,14 +3,6 @@ Imports CalbeRa
 Public Class ChatTests
     Inherits Harness
 
-    Private Function LoggedInWith(ByVal Name As String, ByVal Address As String) As Peer
-        Dim p As Peer = AddPeer(Name, Address)
-        Start()
-        Login()
-        p.NextMessage()
-        Return p
-    End Function
-
     <Fact>
     Public Sub ClickingAContactOpensAChatThatSendsAndReceives()
         Dim Ben As Peer = LoggedInWith("ben", "127.0.0.1")

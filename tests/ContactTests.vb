@@ -73,10 +73,7 @@ Public Class ContactTests
 
     <Fact>
     Public Sub StatusGoesToEveryContactAndComesBack()
-        Dim Ben As Peer = AddPeer("ben", "127.0.0.1")
-        Start()
-        Login()
-        Ben.NextMessage()
+        Dim Ben As Peer = LoggedInWith("ben", "127.0.0.1")
         ' A contact that can't be reached (nothing listens on 127.0.0.3) is skipped.
         AddPeer("dora", "127.0.0.3").Send("HELLO|dora|1")
         Peers.Last().Dispose()

@@ -125,6 +125,15 @@ Public MustInherit Class Harness
         WaitFor(Function() Main.Panel_Contacts.Visible)
     End Sub
 
+    ' Logs in with one peer on the network, past the HELLO it is sent.
+    Protected Function LoggedInWith(ByVal Name As String, ByVal Address As String) As Peer
+        Dim p As Peer = AddPeer(Name, Address)
+        Start()
+        Login()
+        p.NextMessage()
+        Return p
+    End Function
+
     Public Shared Sub WaitFor(ByVal Condition As Func(Of Boolean), Optional ByVal Seconds As Integer = 10)
         Dim Until As Date = Now.AddSeconds(Seconds)
         Dim Done As Boolean = Condition()

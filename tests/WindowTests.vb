@@ -4,14 +4,6 @@ Imports CalbeRa
 Public Class WindowTests
     Inherits Harness
 
-    Private Function LoggedInWithBen() As Peer
-        Dim Ben As Peer = AddPeer("ben", "127.0.0.1")
-        Start()
-        Login()
-        Ben.NextMessage()
-        Return Ben
-    End Function
-
     <Fact>
     Public Sub ApplySavesAndAppliesTheSettingsAndGoesBack()
         Start()
@@ -41,7 +33,7 @@ Public Class WindowTests
 
     <Fact>
     Public Sub TheWindowMinimizesHidesMovesAndCloses()
-        Dim Ben As Peer = LoggedInWithBen()
+        Dim Ben As Peer = LoggedInWith("ben", "127.0.0.1")
         Click(Main.btn_Contacts_Minimize)
         Assert.Equal(New Rectangle(Screen.PrimaryScreen.WorkingArea.Width - 200, Screen.PrimaryScreen.WorkingArea.Height - 40, 200, 40), Main.Bounds)
         Click(Main.btn_Minimize)
@@ -66,7 +58,7 @@ Public Class WindowTests
 
     <Fact>
     Public Sub ShiftF1SwitchesPanicOnAndOff()
-        Dim Ben As Peer = LoggedInWithBen()
+        Dim Ben As Peer = LoggedInWith("ben", "127.0.0.1")
         ClickContact("ben", MouseButtons.Left)
         Dim Chat As Ralrevio_Chat = Chats().Single()
         Dim HotKey As Object() = {Message.Create(Main.Handle, &H312, New IntPtr(1), IntPtr.Zero)}
@@ -85,7 +77,7 @@ Public Class WindowTests
 
     <Fact>
     Public Sub FiveMinutesWithoutAMouseMoveMakeTheUserAway()
-        Dim Ben As Peer = LoggedInWithBen()
+        Dim Ben As Peer = LoggedInWith("ben", "127.0.0.1")
         Main.Timer_Activity.Interval = 1
         Assert.Equal("STATUS|anna|3", Ben.NextMessage())
         Assert.Equal("HELLO|anna|3", Ben.Send("HELLO|ben|1"))
