@@ -12,7 +12,7 @@ Public Class Updater
     Private Sub UpdateID(ByVal ID As Integer)
         WaitFor = "Version"
         Try
-            WebBrowser_Update.Navigate("http://updates.example/php/getinfo.php?id=" & ID & "&tag=Version")
+            WebBrowser_Update.Navigate("https://updates.example/php/getinfo.php?id=" & ID & "&tag=Version")
         Catch ex As Exception
 
         End Try
@@ -22,7 +22,7 @@ Public Class Updater
     Private Sub LinkID(ByVal ID As Integer)
         WaitFor = "Link"
         Try
-            WebBrowser_Update.Navigate("http://updates.example/php/getinfo.php?id=" & ID & "&tag=Link")
+            WebBrowser_Update.Navigate("https://updates.example/php/getinfo.php?id=" & ID & "&tag=Link")
         Catch ex As Exception
 
         End Try
@@ -31,7 +31,7 @@ Public Class Updater
 
     Private Sub Download()
         Try
-            Process.Start("http://updates.example/php/getfile.php?id=3")
+            Process.Start("https://updates.example/php/getfile.php?id=3")
             Me.Close()
         Catch ex As Exception
 
@@ -44,7 +44,8 @@ Public Class Updater
     End Sub
 
     Private Sub WebBrowser_Update_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser_Update.DocumentCompleted
-        If WebBrowser_Update.DocumentText.Contains("Error") Or WebBrowser_Update.DocumentText.Contains("error") Then
+        If WebBrowser_Update.DocumentText.Contains("Error") Or WebBrowser_Update.DocumentText.Contains("error") _
+            Or Not WebBrowser_Update.DocumentText.Contains("<!-- startvalue -->") Or Not WebBrowser_Update.DocumentText.Contains("<!-- endvalue -->") Then
             Label_Status.ForeColor = Color.Red
             Label_Status.Text = "Can not connect to the Server."
         Else
@@ -72,6 +73,7 @@ Public Class Updater
                 If Version_New.Contains("blocked") Then
                     My.Settings.Version_New = "Service eingestellt"
                     Me.Close()
+                    Exit Sub
                 End If
 
                 If Version_Cur = Version_New Then

@@ -102,13 +102,19 @@ Public Class WindowTests
         Start()
         Assert.Equal("0.6", Main.Link_Update.Text)
         Dim Modal As Boolean = False
+        Dim Status As String = Nothing
+        ' The server's page comes without the value's markers (here an empty one): no connection.
         WhenShown(Function(f) TypeOf f Is Updater, Sub(f)
                                                        Modal = f.Modal
+                                                       Dim Search As Updater = CType(f, Updater)
+                                                       Raise(Search.WebBrowser_Update, "OnDocumentCompleted", New WebBrowserDocumentCompletedEventArgs(Nothing))
+                                                       Status = Search.Label_Status.Text
                                                        CalbeRa.My.MySettings.Default.Version_New = "0.7"
                                                        f.Close()
                                                    End Sub)
         Raise(Main.Link_Update, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Main.Link_Update.Links(0)))
         Assert.True(Modal)
+        Assert.Equal("Can not connect to the Server.", Status)
         Assert.Equal("0.7", Main.Link_Update.Text)
     End Sub
 End Class
