@@ -9,7 +9,7 @@ Partial Public Class Ralrevio_Main
     Public Sub PrepareForm()
         'Größe und Positionieren
         Size = Size_Max
-        Location = New Point(My.Computer.Screen.WorkingArea.Width - 200, My.Computer.Screen.WorkingArea.Height - 260)
+        Location = New Point(My.Computer.Screen.WorkingArea.Width - Size_Max.Width, My.Computer.Screen.WorkingArea.Height - Size_Max.Height)
 
         ' All panels share one position, so only the one ArrangePanels shows may be visible.
         Dim l As New Point(0, 40)

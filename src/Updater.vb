@@ -31,7 +31,7 @@ Public Class Updater
 
     Private Sub Download()
         Try
-            Process.Start("https://updates.example/php/getfile.php?id=3")
+            Process.Start("https://updates.example/php/getfile.php?id=" & ID)
             Me.Close()
         Catch ex As Exception
 
