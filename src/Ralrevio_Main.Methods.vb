@@ -137,7 +137,7 @@ Partial Public Class Ralrevio_Main
             Next
             ' Status send failures are ignored so the hide/restore still completes.
             Try
-                SendStatus(CStr(2))
+                SendStatus("2")
             Catch ex As Exception
             End Try
         Else
@@ -148,7 +148,7 @@ Partial Public Class Ralrevio_Main
             Blocked = False
             Refresh()
             Try
-                SendStatus(CStr(1))
+                SendStatus("1")
             Catch ex As Exception
             End Try
         End If
@@ -158,7 +158,7 @@ Partial Public Class Ralrevio_Main
         Try
             ' Any exception, such as an unknown name giving a bad row index, is swallowed and the
             ' call does nothing.
-            DataGridView_User.Rows(CInt(GetIndexByName(Username))).Cells(3).Value = ChatID
+            DataGridView_User.Rows(GetIndexByName(Username)).Cells(3).Value = ChatID
         Catch ex As Exception
         End Try
     End Sub
@@ -481,7 +481,7 @@ Partial Public Class Ralrevio_Main
     End Sub
 
     Private Sub btn_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Close.Click
-        If LogedIn Then SendStatus(CStr(0))
+        If LogedIn Then SendStatus("0")
         NotifyIcon1.Visible = False
         Close()
     End Sub
