@@ -12,12 +12,12 @@ Partial Public Class Ralrevio_Main
         Location = New Point(My.Computer.Screen.WorkingArea.Width - Size_Max.Width, My.Computer.Screen.WorkingArea.Height - Size_Max.Height)
 
         ' All panels share one position, so only the one ArrangePanels shows may be visible.
-        Dim l As New Point(0, 40)
-        Panel_Login.Location = l
-        Panel_Wait.Location = l
-        Panel_NewMail.Location = l
-        Panel_Contacts.Location = l
-        Panel_Settings.Location = l
+        Dim PanelLocation As New Point(0, 40)
+        Panel_Login.Location = PanelLocation
+        Panel_Wait.Location = PanelLocation
+        Panel_NewMail.Location = PanelLocation
+        Panel_Contacts.Location = PanelLocation
+        Panel_Settings.Location = PanelLocation
         ArrangePanels(Panel_Login)
 
         ToolStrip_Chat.Image = My.Resources.spechbubble
